@@ -57,7 +57,8 @@ Public Class TextSelect
             Return m_Box.Text
         End Get
         Set(ByVal value As String)
-            m_Box.Text = value
+            ' Only a change fires TextChanged; the designer's Nothing leaves the empty box as it is.
+            If value <> m_Box.Text Then m_Box.Text = value
         End Set
     End Property
 
