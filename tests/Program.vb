@@ -11,6 +11,14 @@ Friend Module Program
 
     Friend Const AppName As String = "Horseshoe Scoreboard for League Doubles"
 
+    ' A run starts from the defaults, whatever an earlier run left saved.
+    Sub New()
+        Try
+            DeleteSetting(AppName)
+        Catch ex As ArgumentException
+        End Try
+    End Sub
+
     ' Default instances belong to a thread, so they are fetched on the forms' thread.
 
     Friend ReadOnly Property Board As frmScoreboard
