@@ -5,12 +5,11 @@ Namespace GALRARIX.Options
 ''' next key pressed becomes its KeyCode unless a KeyCodeChanging handler cancels it.
 ''' </summary>
 Public Class KeySelect
-    Inherits UserControl
+    Inherits LabelledBoxSelect
 
     Public Event KeyCodeChanging(ByVal sender As KeySelect, ByVal NewKey As Keys, ByRef Cancel As Boolean)
 
-    Private ReadOnly m_Label As New Label With {.TextAlign = ContentAlignment.MiddleLeft, .Height = 20}
-    Private WithEvents m_Box As New TextBox With {.ReadOnly = True, .BackColor = SystemColors.Window}
+    Private WithEvents m_Box As TextBox
     Private m_KeyCode As Keys
     Private m_Active As Boolean
 
@@ -22,36 +21,16 @@ Public Class KeySelect
     Public Property KeyName As String
 
     Public Sub New()
-        Controls.Add(m_Label)
-        Controls.Add(m_Box)
-        LabelWidth = 100
+        MyBase.New(New TextBox With {.ReadOnly = True, .BackColor = SystemColors.Window})
+        m_Box = Box
     End Sub
 
     Public Property KeyLabel As String
         Get
-            Return m_Label.Text
+            Return Caption.Text
         End Get
         Set(ByVal value As String)
-            m_Label.Text = value
-        End Set
-    End Property
-
-    Public Property LabelWidth As Integer
-        Get
-            Return m_Label.Width
-        End Get
-        Set(ByVal value As Integer)
-            m_Label.Width = value
-            m_Box.Left = value
-        End Set
-    End Property
-
-    Public Property BoxWidth As Integer
-        Get
-            Return m_Box.Width
-        End Get
-        Set(ByVal value As Integer)
-            m_Box.Width = value
+            Caption.Text = value
         End Set
     End Property
 

@@ -4,42 +4,21 @@ Namespace GALRARIX.Options
 ''' A label and a text box; Text is the box's text, and TextChanged fires when the box changes.
 ''' </summary>
 Public Class TextSelect
-    Inherits UserControl
+    Inherits LabelledBoxSelect
 
-    Private ReadOnly m_Label As New Label With {.TextAlign = ContentAlignment.MiddleLeft, .Height = 20}
-    Private WithEvents m_Box As New TextBox
+    Private WithEvents m_Box As TextBox
 
     Public Sub New()
-        Controls.Add(m_Label)
-        Controls.Add(m_Box)
-        LabelWidth = 100
+        MyBase.New(New TextBox)
+        m_Box = Box
     End Sub
 
     Public Property TextLabel As String
         Get
-            Return m_Label.Text
+            Return Caption.Text
         End Get
         Set(ByVal value As String)
-            m_Label.Text = value
-        End Set
-    End Property
-
-    Public Property LabelWidth As Integer
-        Get
-            Return m_Label.Width
-        End Get
-        Set(ByVal value As Integer)
-            m_Label.Width = value
-            m_Box.Left = value
-        End Set
-    End Property
-
-    Public Property BoxWidth As Integer
-        Get
-            Return m_Box.Width
-        End Get
-        Set(ByVal value As Integer)
-            m_Box.Width = value
+            Caption.Text = value
         End Set
     End Property
 
