@@ -150,7 +150,9 @@ Public Class LEDNumber
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
         Dim Shown As String = Strings.Right(Text, Cells).PadLeft(Cells)
-        Using Brush As New SolidBrush(ForeColor), Centred As New StringFormat()
+        Using Brush As New SolidBrush(ForeColor), Centred As New StringFormat(StringFormat.GenericTypographic)
+            ' A glyph may be a little wider than its cell; it is not cut off.
+            Centred.FormatFlags = StringFormatFlags.NoClip
             Centred.Alignment = StringAlignment.Center
             Centred.LineAlignment = StringAlignment.Center
             For n As Integer = 0 To Cells - 1
