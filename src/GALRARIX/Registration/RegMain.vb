@@ -40,11 +40,11 @@ Public Class RegMain
     ''' A serial number is valid when it is not empty, is all hexadecimal digits and its check digit
     ''' is right.
     ''' </summary>
-    Public Shared Function SerialValid(ByVal Serial As String) As Boolean
+    Friend Shared Function SerialValid(ByVal Serial As String) As Boolean
         Return Serial <> "" AndAlso Not Serial Like "*[!0-9A-Fa-f]*" AndAlso RegLuhn.LuhnCheckValue(Serial)
     End Function
 
-    Public ReadOnly Property IsRegistered As Boolean
+    Private ReadOnly Property IsRegistered As Boolean
         Get
             Return SerialValid(GetSetting(Application.ProductName, RegistrySection, "Serial", ""))
         End Get
