@@ -73,6 +73,21 @@ Public Class CommonTests
     End Sub
 
     <Fact>
+    Public Sub Stretch_MovesAHighlightFromItsPlace_AndLeavesColumnsAddedAfterRecording()
+        Dim Outer As New Panel With {.ClientSize = New Size(200, 100)}
+        Dim Frame As New GALRARIX.Common.Highlight With {.Location = New Point(50, 30)}
+        Dim List As New ListView()
+        Outer.Controls.AddRange({Frame, List})
+        Dim Layout As New GALRARIX.Common.Stretch(Outer)
+        Layout.RecordProps()
+        List.Columns.Add("Added", 40)
+        Outer.ClientSize = New Size(400, 200)
+        Layout.StretchProps()
+        Assert.Equal(New Point(100, 60), Frame.Location)
+        Assert.Equal(40, List.Columns(0).Width)
+    End Sub
+
+    <Fact>
     Public Sub AppliedOptions_NumberBackgroundAndTextColourReachEveryLEDAndLabel()
         Program.Start()
         Try

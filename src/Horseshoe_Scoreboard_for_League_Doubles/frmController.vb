@@ -46,7 +46,7 @@ Public Class frmController
     ''' <summary>
     ''' Entering any LED number moves the highlight onto that control.
     ''' </summary>
-    Private Sub lednANY_Enter(sender As Object, e As System.EventArgs) Handles lednShoesPitched.Enter, lednGame.Enter, lednCourt.Enter, lednTotalVisitor.Enter, lednHandicapVisitor.Enter, lednHandicapHome.Enter, lednScoreVisitorPlayerB.Enter, lednRingersVisitorPlayerB.Enter, lednScoreVisitorPlayerA.Enter, lednRingersVisitorPlayerA.Enter, lednRingersHomePlayerB.Enter, lednScoreHomePlayerB.Enter, lednRingersHomePlayerA.Enter, lednScoreHomePlayerA.Enter
+    Private Sub lednANY_Enter(sender As Object, e As System.EventArgs) Handles lednShoesPitched.Enter, lednGame.Enter, lednCourt.Enter, lednTotalVisitor.Enter, lednTotalHome.Enter, lednHandicapVisitor.Enter, lednHandicapHome.Enter, lednScoreVisitorPlayerB.Enter, lednRingersVisitorPlayerB.Enter, lednScoreVisitorPlayerA.Enter, lednRingersVisitorPlayerA.Enter, lednRingersHomePlayerB.Enter, lednScoreHomePlayerB.Enter, lednRingersHomePlayerA.Enter, lednScoreHomePlayerA.Enter
         MyHighlight.SelectedElement(sender, False)
     End Sub
 

@@ -710,10 +710,9 @@ Public Class frmScoreboard
 
     End Sub
 
-    Private Sub lednANY_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lednScoreHomePlayerA.Enter, lednRingersHomePlayerA.Enter, lednRingersHomePlayerB.Enter, lednScoreHomePlayerB.Enter, lednScoreVisitorPlayerB.Enter, lednRingersVisitorPlayerB.Enter, lednScoreVisitorPlayerA.Enter, lednRingersVisitorPlayerA.Enter, lednHandicapVisitor.Enter, lednHandicapHome.Enter, lednTotalVisitor.Enter, lednCourt.Enter, lednGame.Enter, lednShoesPitched.Enter
+    Private Sub lednANY_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lednScoreHomePlayerA.Enter, lednRingersHomePlayerA.Enter, lednRingersHomePlayerB.Enter, lednScoreHomePlayerB.Enter, lednScoreVisitorPlayerB.Enter, lednRingersVisitorPlayerB.Enter, lednScoreVisitorPlayerA.Enter, lednRingersVisitorPlayerA.Enter, lednHandicapVisitor.Enter, lednHandicapHome.Enter, lednTotalVisitor.Enter, lednTotalHome.Enter, lednCourt.Enter, lednGame.Enter, lednShoesPitched.Enter
 
-        ' Entering any of the listed digit controls moves the highlight to it. Total Home is not
-        ' in the Handles list.
+        ' Entering any of the listed digit controls moves the highlight to it.
         MyHighlight.SelectedElement(CType(sender, Control), False)
 
     End Sub

@@ -294,6 +294,7 @@ Namespace GALRARIX.Common
 									.SpeedDistance = o.SpeedDistance
 								Case "Highlight"
 									Dim h As Highlight = DirectCast(o, Highlight)
+									.Location = c.Location
 									.ThicknessProportion = h.ThicknessProportion
 								Case "ucBall"
 									.Bounds = c.Bounds
@@ -489,7 +490,8 @@ Namespace GALRARIX.Common
 					Dim i As Integer
 					If Not CurrentInfo.ColumnWidths Is Nothing Then
 						' Widths are applied by position, in the column order seen when recording.
-						For i = 0 To obj.Columns.Count - 1
+						' Columns added since then keep their own width.
+						For i = 0 To Math.Min(obj.Columns.Count, CurrentInfo.ColumnWidths.Length) - 1
 							obj.Columns.Item(i).Width = Int(CurrentInfo.ColumnWidths(i) * SizeProportion)
 						Next
 					End If
