@@ -675,7 +675,7 @@ Public Class frmScoreboard
     ''' SizeChanged can fire before Load has created m_oStretch, so the guard prevents a null
     ''' reference.
     ''' </summary>
-    Private Sub frmController_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmScoreboard_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
 
         If Not IsNothing(m_oStretch) Then
 
