@@ -82,7 +82,7 @@ Public Class frmController
     End Sub
 
     Private Sub btnVBRingersPlus1_Click(sender As System.Object, e As System.EventArgs) Handles btnVBRingersPlus1.Click
-        frmScoreboard.RingerVisitorPlayerBPlus1()
+        frmScoreboard.RingersVisitorPlayerBPlus1()
     End Sub
 
     Private Sub btnVAScorePlus1_Click(sender As System.Object, e As System.EventArgs) Handles btnVAScorePlus1.Click

@@ -333,7 +333,7 @@ Public Class frmScoreboard
         hScoreVB.Value = CStr(CDbl(hScoreVB.Value) + 3)
     End Sub
 
-    Friend Sub RingerVisitorPlayerBPlus1()
+    Friend Sub RingersVisitorPlayerBPlus1()
         hRingersVB.Value = CStr(CDbl(hRingersVB.Value) + 1)
     End Sub
 
@@ -491,7 +491,7 @@ Public Class frmScoreboard
 
             Case SBOptions("VisitorRingersPlayerBPlus1")
 
-                RingerVisitorPlayerBPlus1()
+                RingersVisitorPlayerBPlus1()
 
             Case SBOptions("ShoesPitchedPlus2")
 
