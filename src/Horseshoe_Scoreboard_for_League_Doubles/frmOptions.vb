@@ -18,7 +18,7 @@ Public Class frmOptions
 
     End Sub
 
-    Private Sub TextSelect4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTitle.Load
+    Private Sub tsTitle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTitle.Load
 
     End Sub
 
@@ -177,7 +177,7 @@ Public Class frmOptions
         PageOptionStore.Text("ShowControlScreen") = chkShowControlScreen.CheckState
     End Sub
 
-    Private Sub ksHomeScorePlus1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles ksHomeScorePlayerAPlus1.Load
+    Private Sub ksHomeScorePlayerAPlus1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles ksHomeScorePlayerAPlus1.Load
 
     End Sub
 
