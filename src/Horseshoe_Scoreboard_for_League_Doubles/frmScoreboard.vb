@@ -36,22 +36,22 @@ Public Class frmScoreboard
     Friend WithEvents hTotalV As New NumberHandler(0, 99, False, False, False)
 
     Friend Sub NewGame()
-        hScoreHA.Value = CStr(0)
-        hRingersHA.Value = CStr(0)
-        hScoreHB.Value = CStr(0)
-        hRingersHB.Value = CStr(0)
-        hScoreVA.Value = CStr(0)
-        hRingersVA.Value = CStr(0)
+        hScoreHA.Value = "0"
+        hRingersHA.Value = "0"
+        hScoreHB.Value = "0"
+        hRingersHB.Value = "0"
+        hScoreVA.Value = "0"
+        hRingersVA.Value = "0"
         ' The game number carries over and advances by one, while court and both handicaps are
         ' left as they were, so a new game keeps the same court and handicap settings.
         hGame.Value = CStr(CDbl(hGame.Value) + 1)
-        hScoreVB.Value = CStr(0)
-        hRingersVB.Value = CStr(0)
+        hScoreVB.Value = "0"
+        hRingersVB.Value = "0"
         ' Totals are zeroed here as well, not left to UpdateTotals, so they read 0 whatever order
         ' the score resets above arrive in.
-        hTotalH.Value = CStr(0)
-        hShoesPitched.Value = CStr(0)
-        hTotalV.Value = CStr(0)
+        hTotalH.Value = "0"
+        hShoesPitched.Value = "0"
+        hTotalV.Value = "0"
     End Sub
 
     ''' <summary>
@@ -376,7 +376,7 @@ Public Class frmScoreboard
             hTotalH.Value = CStr(Val(hScoreHA.Value) + Val(hScoreHB.Value) + Val(hHandicapH.Value))
         Else
 
-            hTotalH.Value = CStr(0)
+            hTotalH.Value = "0"
 
         End If
 
@@ -388,7 +388,7 @@ Public Class frmScoreboard
 
         Else
 
-            hTotalV.Value = CStr(0)
+            hTotalV.Value = "0"
 
         End If
 
@@ -555,7 +555,7 @@ Public Class frmScoreboard
 
         SBOptions.ColorAdd("SelectedElement", Color.Orange, "")
 
-        SBOptions.TextAdd("SelectedThicknes", CStr(0), "")
+        SBOptions.TextAdd("SelectedThicknes", "0", "")
 
         SBOptions.TextAdd("TeamNameHome", "Home Team", "")
 
@@ -713,7 +713,7 @@ Public Class frmScoreboard
     Private Sub lednANY_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lednScoreHomePlayerA.Enter, lednRingersHomePlayerA.Enter, lednRingersHomePlayerB.Enter, lednScoreHomePlayerB.Enter, lednScoreVisitorPlayerB.Enter, lednRingersVisitorPlayerB.Enter, lednScoreVisitorPlayerA.Enter, lednRingersVisitorPlayerA.Enter, lednHandicapVisitor.Enter, lednHandicapHome.Enter, lednTotalVisitor.Enter, lednTotalHome.Enter, lednCourt.Enter, lednGame.Enter, lednShoesPitched.Enter
 
         ' Entering any of the listed digit controls moves the highlight to it.
-        MyHighlight.SelectedElement(CType(sender, Control), False)
+        MyHighlight.SelectedElement(sender, False)
 
     End Sub
 
