@@ -437,8 +437,8 @@ Namespace GALRARIX.Common
 						SizeInitial = obj.size
 						' CInt rounds and Math.Max keeps at least 1 pixel. Example: 100 at 1.5
 						' gives 150, and 1 at 0.3 gives 1.
-						If CurrentInfo.Size.Width > 0 Then SizeInitial.Width = Int(Math.Max(CInt(CurrentInfo.Size.Width * SizeProportion), 1))
-						If CurrentInfo.Size.Height > 0 Then SizeInitial.Height = Int(Math.Max(CInt(CurrentInfo.Size.Height * SizeProportion), 1))
+						If CurrentInfo.Size.Width > 0 Then SizeInitial.Width = Math.Max(CInt(CurrentInfo.Size.Width * SizeProportion), 1)
+						If CurrentInfo.Size.Height > 0 Then SizeInitial.Height = Math.Max(CInt(CurrentInfo.Size.Height * SizeProportion), 1)
 						obj.size = SizeInitial
 					End If
 					
@@ -475,7 +475,7 @@ Namespace GALRARIX.Common
 					' of 1 becomes 0 at any proportion below 1.
 					If CurrentInfo.BorderWidth > 0 Then obj.borderwidth = Int(CurrentInfo.BorderWidth * SizeProportion)
 					If CurrentInfo.CornerRadius > 0 Then obj.cornerradius = Int(CurrentInfo.CornerRadius * SizeProportion)
-					If CurrentInfo.FontSize > 0 Then obj.fontsize = Int(Math.Max(CInt(CurrentInfo.FontSize * SizeProportion), 1))
+					If CurrentInfo.FontSize > 0 Then obj.fontsize = Math.Max(CInt(CurrentInfo.FontSize * SizeProportion), 1)
 					If CurrentInfo.FontDigitFontSize > 0 Then obj.FontDigitFont = GetAdjustedFont(obj.FontDigitFont, CurrentInfo.FontDigitFontSize, SizeProportion)
 					If CurrentInfo.Spacing > 0 Then obj.Spacing = Int(CurrentInfo.Spacing * SizeProportion)
 					If CurrentInfo.PaddingSeparator > 0 Then obj.PaddingSeparator = Int(CurrentInfo.PaddingSeparator * SizeProportion)
